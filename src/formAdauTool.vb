@@ -1,4 +1,4 @@
-Imports LDA.Device
+Imports MELDAREL.Device
 
 Public Class formAdauTool
     Dim WithEvents zes22 As ZES22

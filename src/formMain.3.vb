@@ -597,11 +597,11 @@ finConnect:
 
 
     Private Sub HerramientaDiscover(sender As Object, e As EventArgs) Handles btnDiscoverTool.Click
-        Dim discoverForm As formMELDARELDiscover = Nothing
+        Dim discoverForm As formLDADiscover = Nothing
 
         Try
 
-            discoverForm = New formMELDARELDiscover()
+            discoverForm = New formLDADiscover()
             discoverForm.EnablePortConfiguration()
             discoverForm.Text = Me.LabelMELDARELDiscoverTool.Text
             discoverForm.Icon = Me.Icon

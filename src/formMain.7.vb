@@ -550,4 +550,52 @@ theEnd:
         End Try
     End Function
 
+    ''' <summary>
+    ''' Writes value under key in section, finding the key by the same rules as IniFileGetKey. A found
+    ''' line takes the new value; else the key is added at the end of its section, and the section or
+    ''' the file is created when missing. Every other line is kept.
+    ''' </summary>
+    Public Shared Function IniFileSetKey(ByVal iniFileName As String, ByVal section As String, ByVal key As String, ByVal value As String) As Boolean
+        If String.IsNullOrEmpty(iniFileName) Or String.IsNullOrEmpty(section) Or String.IsNullOrEmpty(key) Then Return False
+
+        Try
+            Dim lines As New List(Of String)
+            If IO.File.Exists(iniFileName) Then lines.AddRange(IO.File.ReadAllLines(iniFileName))
+            Dim currentSection As String = String.Empty
+            Dim addRegister As Boolean = True
+            ' Where a new key goes: after the last line of the section, -1 while it is not found.
+            Dim sectionEnd As Integer = -1
+            For i As Integer = 0 To lines.Count - 1
+                Dim sinEspacios As String = lines(i).Trim
+                If sinEspacios.Length <= 0 Then Continue For
+
+                If sinEspacios(0) = "#" Or sinEspacios(0) = ";" Then 'Es un comentario
+                    Continue For
+                ElseIf sinEspacios(0) = "[" And sinEspacios(sinEspacios.Length - 1) = "]" Then 'Una nueva seccion
+                    currentSection = sinEspacios.Replace("[", "").Replace("]", "")
+                    addRegister = False
+                    If currentSection = section Then sectionEnd = i + 1
+                ElseIf currentSection = section Or addRegister Then
+                    If currentSection = section Then sectionEnd = i + 1
+                    Dim splited As String() = lines(i).Split("=")
+                    If splited.Length <> 2 OrElse splited(0).Contains(key) = False Then Continue For
+
+                    lines(i) = splited(0) & "=" & value
+                    IO.File.WriteAllLines(iniFileName, lines)
+                    Return True
+                End If
+            Next
+
+            If sectionEnd < 0 Then
+                lines.Add("[" & section & "]")
+                sectionEnd = lines.Count
+            End If
+            lines.Insert(sectionEnd, key & "=" & value)
+            IO.File.WriteAllLines(iniFileName, lines)
+            Return True
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
+
 End Class

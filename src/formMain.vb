@@ -1,4 +1,4 @@
-Imports LDA.Device
+Imports MELDAREL.Device
 Imports System.IO
 
 Partial Public Class formMain
