@@ -348,9 +348,12 @@ L6:
 			rbSalida3.Visible = salidas >= 3
 			rbSalida4.Visible = salidas >= 4
 			
-			' A model change resets the selection to input 1 and output 1.
+			' A model change resets the selection to input 1 and output 1. A button that is already
+			' checked raises no event, so the channels are set here too.
 			rbEntrada1.Checked = True
 			rbSalida1.Checked = True
+			curSelectedInputCh = 1
+			curSelectedOutputCh = 1
 			
 			If entradas > 0 Then
 				rbMatrixAdvIn1.Checked = True

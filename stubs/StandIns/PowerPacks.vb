@@ -26,7 +26,7 @@ Namespace Microsoft.VisualBasic.PowerPacks
         End Sub
 
         Protected Sub Changed()
-            If Owner IsNot Nothing Then Owner.Invalidate()
+            If Owner IsNot Nothing Then Owner.Redraw()
         End Sub
 
         Friend MustOverride Sub Paint(g As Graphics)
@@ -124,21 +124,37 @@ Namespace Microsoft.VisualBasic.PowerPacks
         End Sub
     End Class
 
-    ' A transparent control behind its siblings that paints its visible shapes in list order.
+    ' Paints its visible shapes, in list order, on its parent's own surface under every sibling
+    ' control; the container itself shows nothing, so it never hides another control.
     Public Class ShapeContainer
         Inherits Control
         Public ReadOnly Shapes As New ShapeCollection(Me)
+        Private painted As Control
 
-        Public Sub New()
-            SetStyle(ControlStyles.SupportsTransparentBackColor, True)
-            BackColor = Color.Transparent
+        ' The shapes are drawn from the container's location on the parent; it takes no room itself.
+        Protected Overrides Sub SetBoundsCore(x As Integer, y As Integer, width As Integer, height As Integer, specified As BoundsSpecified)
+            MyBase.SetBoundsCore(x, y, 0, 0, specified)
         End Sub
 
-        Protected Overrides Sub OnPaint(e As PaintEventArgs)
-            MyBase.OnPaint(e)
+        Protected Overrides Sub OnParentChanged(e As EventArgs)
+            MyBase.OnParentChanged(e)
+            If painted IsNot Nothing Then RemoveHandler painted.Paint, AddressOf PaintShapes
+            painted = Parent
+            If painted IsNot Nothing Then AddHandler painted.Paint, AddressOf PaintShapes
+        End Sub
+
+        Friend Sub Redraw()
+            If Parent IsNot Nothing Then Parent.Invalidate()
+        End Sub
+
+        Private Sub PaintShapes(sender As Object, e As PaintEventArgs)
+            Dim g As Graphics = e.Graphics
+            Dim saved As Drawing2D.GraphicsState = g.Save()
+            g.TranslateTransform(Left, Top)
             For Each s As Shape In Shapes.ToArray()
-                If s.Visible Then s.Paint(e.Graphics)
+                If s.Visible Then s.Paint(g)
             Next
+            g.Restore(saved)
         End Sub
     End Class
 
@@ -155,7 +171,7 @@ Namespace Microsoft.VisualBasic.PowerPacks
                 s.Owner = owner
                 Add(s)
             Next
-            owner.Invalidate()
+            owner.Redraw()
         End Sub
     End Class
 End Namespace
