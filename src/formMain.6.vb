@@ -55,7 +55,7 @@ Partial Public Class formMain
                 ' Sources from 9 upward are network inputs and are moved to follow the physical
                 ' inputs. With 2 physical inputs, 9 becomes row 3 and 10 becomes row 4. Any other
                 ' value above the physical range becomes 0 and hides the line.
-                If p(i) >= 9 And p(i) <= 9 + modelOutputsCount Then
+                If p(i) >= 9 And p(i) < 9 + modelOutputsCount Then
                     p(i) = p(i) - 8 + modelInputsCount
                 Else
                     p(i) = 0

@@ -45,12 +45,12 @@ Partial Public Class formMain
             Next
 
             lastModelInputsCount = modelInputsCount
-            ' The default source is the first physical input, or rbMatrixAdvIn4 when the model has
-            ' no physical inputs.
+            ' The default source is the first physical input, or the first CobraNet input
+            ' (rbMatrixAdvIn5) when the model has no physical inputs.
             If modelInputsCount > 0 Then
                 rbMatrixAdvIn1.Checked = True
             Else
-                rbMatrixAdvIn4.Checked = True
+                rbMatrixAdvIn5.Checked = True
             End If
         End If
 

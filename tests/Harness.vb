@@ -11,6 +11,13 @@ Public Module Harness
     ' Starts the given units (each "ip,firmware") in place of any started before.
     Public Function StartUnits(ParamArray specs As String()) As List(Of Unit)
         If hostStarted IsNot Nothing Then hostStarted.Stop()
+        ' Windows a failed test left open.
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+            f.Close()
+        Next
+        ' A window opened in Spanish leaves its culture on the thread.
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+        Threading.Thread.CurrentThread.CurrentUICulture = New Globalization.CultureInfo("en")
         Dim units As New List(Of Unit)
         For Each spec In specs
             Dim f As String() = spec.Split(","c)

@@ -119,7 +119,8 @@ Public Class Unit
 
     Public Sub Handle(p As String(), from As IPEndPoint)
         SyncLock gate
-            If DateTime.Now < silentUntil Then Exit Sub
+            ' A stopped unit, or one restarting, is silent.
+            If socket.Client Is Nothing OrElse DateTime.Now < silentUntil Then Exit Sub
             Select Case p(0)
                 Case "POLL"
                     Answer(from, "STATE", ZES22.Pack(State))
