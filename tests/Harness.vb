@@ -112,3 +112,14 @@ Public Module Harness
         Return If(field Is Nothing, "", CStr(field.GetValue(f)))
     End Function
 End Module
+
+' Tests of the main window connected to one stand-in unit at 127.0.0.21.
+Public MustInherit Class ConnectedMainTests
+    Protected ReadOnly unit As Unit
+    Protected ReadOnly f As formMain
+
+    Protected Sub New()
+        unit = StartUnits("127.0.0.21,1.05")(0)
+        f = ConnectMain("127.0.0.21")
+    End Sub
+End Class

@@ -1,12 +1,6 @@
 ' The routing matrix, simple and advanced, against a stand-in unit.
 Public Class MatrixTests
-    Private ReadOnly unit As Unit
-    Private ReadOnly f As formMain
-
-    Public Sub New()
-        unit = StartUnits("127.0.0.21,1.05")(0)
-        f = ConnectMain("127.0.0.21")
-    End Sub
+    Inherits ConnectedMainTests
 
     <Fact> Public Sub RoutesShowAndOutputBoxesRouteTheSelectedSource()
         unit.State.Cobranet.ucCM2_Salida(1) = 1

@@ -1,12 +1,6 @@
 ' Model change, presets and restart, against a stand-in unit.
 Public Class ModelAndPresetTests
-    Private ReadOnly unit As Unit
-    Private ReadOnly f As formMain
-
-    Public Sub New()
-        unit = StartUnits("127.0.0.21,1.05")(0)
-        f = ConnectMain("127.0.0.21")
-    End Sub
+    Inherits ConnectedMainTests
 
     <Fact> Public Sub ModelChangeRestartsTheUnitWithTheNewInputsAndOutputs()
         Dim told = Answering(DialogResult.OK, Sub() f.rb31.Checked = True)

@@ -1,12 +1,6 @@
 ' Each job of the main window's settings, through its controls against a stand-in unit.
 Public Class SettingsTests
-    Private ReadOnly unit As Unit
-    Private ReadOnly f As formMain
-
-    Public Sub New()
-        unit = StartUnits("127.0.0.21,1.05")(0)
-        f = ConnectMain("127.0.0.21")
-    End Sub
+    Inherits ConnectedMainTests
 
     <Fact> Public Sub LiveStatusShowsTheUnitsState()
         unit.State.Data.NTC_Temp1 = 41.5
