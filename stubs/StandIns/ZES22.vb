@@ -369,10 +369,9 @@ Namespace MELDAREL.Device
                 Dim parts As String()
                 Try
                     parts = Text.Encoding.UTF8.GetString(c.Receive(from)).Split(vbTab)
-                Catch ex As SocketException
-                    If client Is c Then Continue Do ' unit not there yet
-                    Exit Sub
-                Catch ex As ObjectDisposedException
+                Catch ex As Exception
+                    ' No unit there yet, or the connection was closed.
+                    If client Is c Then Continue Do
                     Exit Sub
                 End Try
                 Select Case parts(0)

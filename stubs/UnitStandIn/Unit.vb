@@ -41,12 +41,21 @@ Public Class Unit
     Public Shared Sub ReceiveLoop(s As UdpClient, handler As Action(Of String(), IPEndPoint))
         Dim from As New IPEndPoint(IPAddress.Any, 0)
         Do
+            Dim data As Byte()
             Try
-                handler(Text.Encoding.UTF8.GetString(s.Receive(from)).Split(vbTab), New IPEndPoint(from.Address, from.Port))
-            Catch ex As ObjectDisposedException
-                Exit Sub
+                data = s.Receive(from)
             Catch ex As SocketException
-                If s.Client Is Nothing OrElse Not s.Client.IsBound Then Exit Sub
+                ' An ICMP error about a client that went away; a closed socket ends the loop.
+                If s.Client Is Nothing Then Exit Sub
+                Continue Do
+            Catch ex As Exception
+                ' Closed while waiting.
+                Exit Sub
+            End Try
+            Try
+                handler(Text.Encoding.UTF8.GetString(data).Split(vbTab), New IPEndPoint(from.Address, from.Port))
+            Catch ex As Exception
+                Console.WriteLine(from.Address.ToString() & " command not applied: " & ex.Message)
             End Try
         Loop
     End Sub
