@@ -501,53 +501,63 @@ theEnd:
         Try
             If IO.File.Exists(iniFileName) = False Then Return False
 
-            Dim currentSection As String = String.Empty
             Dim lines As String() = IO.File.ReadAllLines(iniFileName)
-            Dim encontrado As Boolean = False
-            Dim splited As String() = Nothing
-            Dim sinEspacios As String
+            Dim found As Integer = IniFileFindKey(lines, section, key, Nothing)
+            If found < 0 Then Return False
 
-            ' Keys that appear before the first section header match whatever section is
-            ' requested.
-            Dim addRegister As Boolean = True
-            For Each line In lines
-                sinEspacios = line.Trim
-                If sinEspacios Is Nothing Then Continue For
-                If sinEspacios.Length <= 0 Then Continue For
-
-                If sinEspacios(0) = "#" Or sinEspacios(0) = ";" Then 'Es un comentario
-                    Continue For
-                ElseIf sinEspacios(0) = "[" And sinEspacios(sinEspacios.Length - 1) = "]" Then 'Una nueva seccion
-                    ' The brackets are stripped, and the section name is compared
-                    ' case-sensitively.
-                    currentSection = sinEspacios.Replace("[", "").Replace("]", "")
-                    addRegister = False
-                ElseIf currentSection = section Or addRegister Then
-                    If line.Contains("=") = False Then Continue For
-
-                    splited = line.Split("=")
-                    ' Lines with more than one "=" are skipped.
-                    If splited.Length <> 2 Then Continue For
-
-                    ' This is a substring match: key "Port" also matches "ComPort". The first
-                    ' matching line wins.
-                    If splited(0).Contains(key) = False Then Continue For
-
-                    ' Spaces and double quotes are trimmed from both ends. For example, ' "abc" '
-                    ' becomes abc.
-                    value = splited(1).Trim(" "c, Chr(34))
-
-                    'Ha llegado a la solucion
-                    encontrado = True
-                    Exit For
-                End If
-            Next
-
-            Return encontrado
+            ' Spaces and double quotes are trimmed from both ends. For example, ' "abc" '
+            ' becomes abc.
+            value = lines(found).Split("=")(1).Trim(" "c, Chr(34))
+            Return True
         Catch ex As Exception
             ' Any read or parse error is reported as not found.
             Return False
         End Try
+    End Function
+
+    ''' <summary>
+    ''' The index of the line that holds key in section, or -1; sectionEnd is the index just after the
+    ''' section's last line, or -1 when the section is missing.
+    ''' </summary>
+    Private Shared Function IniFileFindKey(ByVal lines As IList(Of String), ByVal section As String, ByVal key As String, ByRef sectionEnd As Integer) As Integer
+        Dim currentSection As String = String.Empty
+        Dim splited As String() = Nothing
+        Dim sinEspacios As String
+        sectionEnd = -1
+
+        ' Keys that appear before the first section header match whatever section is
+        ' requested.
+        Dim addRegister As Boolean = True
+        For i As Integer = 0 To lines.Count - 1
+            sinEspacios = lines(i).Trim
+            If sinEspacios.Length <= 0 Then Continue For
+
+            If sinEspacios(0) = "#" Or sinEspacios(0) = ";" Then 'Es un comentario
+                Continue For
+            ElseIf sinEspacios(0) = "[" And sinEspacios(sinEspacios.Length - 1) = "]" Then 'Una nueva seccion
+                ' The brackets are stripped, and the section name is compared
+                ' case-sensitively.
+                currentSection = sinEspacios.Replace("[", "").Replace("]", "")
+                addRegister = False
+                If currentSection = section Then sectionEnd = i + 1
+            ElseIf currentSection = section Or addRegister Then
+                If currentSection = section Then sectionEnd = i + 1
+                If lines(i).Contains("=") = False Then Continue For
+
+                splited = lines(i).Split("=")
+                ' Lines with more than one "=" are skipped.
+                If splited.Length <> 2 Then Continue For
+
+                ' This is a substring match: key "Port" also matches "ComPort". The first
+                ' matching line wins.
+                If splited(0).Contains(key) = False Then Continue For
+
+                'Ha llegado a la solucion
+                Return i
+            End If
+        Next
+
+        Return -1
     End Function
 
     ''' <summary>
@@ -561,36 +571,17 @@ theEnd:
         Try
             Dim lines As New List(Of String)
             If IO.File.Exists(iniFileName) Then lines.AddRange(IO.File.ReadAllLines(iniFileName))
-            Dim currentSection As String = String.Empty
-            Dim addRegister As Boolean = True
-            ' Where a new key goes: after the last line of the section, -1 while it is not found.
-            Dim sectionEnd As Integer = -1
-            For i As Integer = 0 To lines.Count - 1
-                Dim sinEspacios As String = lines(i).Trim
-                If sinEspacios.Length <= 0 Then Continue For
-
-                If sinEspacios(0) = "#" Or sinEspacios(0) = ";" Then 'Es un comentario
-                    Continue For
-                ElseIf sinEspacios(0) = "[" And sinEspacios(sinEspacios.Length - 1) = "]" Then 'Una nueva seccion
-                    currentSection = sinEspacios.Replace("[", "").Replace("]", "")
-                    addRegister = False
-                    If currentSection = section Then sectionEnd = i + 1
-                ElseIf currentSection = section Or addRegister Then
-                    If currentSection = section Then sectionEnd = i + 1
-                    Dim splited As String() = lines(i).Split("=")
-                    If splited.Length <> 2 OrElse splited(0).Contains(key) = False Then Continue For
-
-                    lines(i) = splited(0) & "=" & value
-                    IO.File.WriteAllLines(iniFileName, lines)
-                    Return True
+            Dim sectionEnd As Integer
+            Dim found As Integer = IniFileFindKey(lines, section, key, sectionEnd)
+            If found >= 0 Then
+                lines(found) = lines(found).Split("=")(0) & "=" & value
+            Else
+                If sectionEnd < 0 Then
+                    lines.Add("[" & section & "]")
+                    sectionEnd = lines.Count
                 End If
-            Next
-
-            If sectionEnd < 0 Then
-                lines.Add("[" & section & "]")
-                sectionEnd = lines.Count
+                lines.Insert(sectionEnd, key & "=" & value)
             End If
-            lines.Insert(sectionEnd, key & "=" & value)
             IO.File.WriteAllLines(iniFileName, lines)
             Return True
         Catch ex As Exception
