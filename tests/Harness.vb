@@ -20,8 +20,7 @@ Public Module Harness
         Threading.Thread.CurrentThread.CurrentUICulture = New Globalization.CultureInfo("en")
         Dim units As New List(Of Unit)
         For Each spec In specs
-            Dim f As String() = spec.Split(","c)
-            units.Add(New Unit(f(0), f(1), "02-00-00-00-00-0" & (units.Count + 1), "DN" & (1001 + units.Count)))
+            units.Add(Unit.FromSpec(spec, units.Count + 1))
         Next
         hostStarted = New UnitHost(units)
         hostStarted.Start()

@@ -4,12 +4,9 @@
 Public Module Program
     Public Sub Main(args As String())
         Dim units As New List(Of Unit)
-        For Each arg In args
-            Dim f As String() = arg.Split(","c)
-            Dim n As Integer = units.Count + 1
-            units.Add(New Unit(f(0), If(f.Length > 1, f(1), "1.05"), If(f.Length > 2, f(2), "02-00-00-00-00-" & n.ToString("X2")), If(f.Length > 3, f(3), "DN" & (1000 + n))))
+        For Each arg In If(args.Length = 0, {"127.0.0.1"}, args)
+            units.Add(Unit.FromSpec(arg, units.Count + 1))
         Next
-        If units.Count = 0 Then units.Add(New Unit("127.0.0.1", "1.05", "02-00-00-00-00-01", "DN1001"))
         Dim host As New UnitHost(units)
         host.Start()
         For Each u In units

@@ -25,6 +25,12 @@ Public Class Unit
         defaultPreset = Factory()
     End Sub
 
+    ' The n-th unit from "ip[,firmware[,mac[,serial]]]"; what is left out gets n's own default.
+    Public Shared Function FromSpec(spec As String, n As Integer) As Unit
+        Dim f As String() = spec.Split(","c)
+        Return New Unit(f(0), If(f.Length > 1, f(1), "1.05"), If(f.Length > 2, f(2), "02-00-00-00-00-" & n.ToString("X2")), If(f.Length > 3, f(3), "DN" & (1000 + n)))
+    End Function
+
     Public Sub Start()
         socket = New UdpClient(New IPEndPoint(IPAddress.Parse(Ip), UnitHost.PORT))
         socket.EnableBroadcast = True
