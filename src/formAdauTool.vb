@@ -7,7 +7,11 @@ Public Class formAdauTool
         If txtDatosSet.Text.Trim = "" Or txtDireccionSet.Text.Trim = "" Or lstDispositivo.SelectedIndex = -1 Then
             MsgBox("Tiene que rellenar los campos Dirección y Datos.", MsgBoxStyle.Information, "Error")
         Else
-            zes22.set_Reg_ADAU(hexToDec(txtDireccionSet.Text.Trim), hexToDec(txtDatosSet.Text.Trim), lstDispositivo.Items(lstDispositivo.SelectedIndex))
+            Try
+                zes22.set_Reg_ADAU(hexToDec(txtDireccionSet.Text.Trim), hexToDec(txtDatosSet.Text.Trim), lstDispositivo.Items(lstDispositivo.SelectedIndex))
+            Catch ex As Exception When TypeOf ex Is FormatException OrElse TypeOf ex Is OverflowException OrElse TypeOf ex Is ArgumentException
+                MsgBox("Dirección y Datos tienen que ser números hexadecimales.", MsgBoxStyle.Information, "Error")
+            End Try
         End If
 
     End Sub
@@ -16,7 +20,11 @@ Public Class formAdauTool
         If txtDireccionGet.Text.Trim = "" Or lstDispositivo.SelectedIndex = -1 Then
             MsgBox("Tiene que rellenar el campo Dirección.", MsgBoxStyle.Information, "Error")
         Else
-            zes22.get_Reg_ADAU(hexToDec(txtDireccionGet.Text.Trim), lstDispositivo.Items(lstDispositivo.SelectedIndex))
+            Try
+                zes22.get_Reg_ADAU(hexToDec(txtDireccionGet.Text.Trim), lstDispositivo.Items(lstDispositivo.SelectedIndex))
+            Catch ex As Exception When TypeOf ex Is FormatException OrElse TypeOf ex Is OverflowException OrElse TypeOf ex Is ArgumentException
+                MsgBox("La dirección tiene que ser un número hexadecimal.", MsgBoxStyle.Information, "Error")
+            End Try
         End If
     End Sub
 
@@ -26,7 +34,12 @@ Public Class formAdauTool
             If txtIP.Text.Trim <> "" Then
                 If Me.Text <> "Equipo Conectado" Then
                     If zes22 Is Nothing Then zes22 = New ZES22()
-                    zes22.foConnect(txtIP.Text.Trim, 60000)
+                    Try
+                        zes22.foConnect(txtIP.Text.Trim, 60000)
+                    Catch ex As FormatException
+                        MsgBox("La dirección IP no es válida.", MsgBoxStyle.Information, "Error")
+                        Exit Sub
+                    End Try
                     pComandos.Enabled = True
                     tmrRefresco.Start()
                 End If
@@ -87,8 +100,8 @@ Public Class formAdauTool
 #End Region
 
     Private Function hexToDec(ByVal value As String) As Integer
-        ' Accepts an optional "0x" prefix: "0x4000" gives 16384. Non-hex text throws
-        ' FormatException.
+        ' Accepts an optional "0x" prefix: "0x4000" gives 16384. Non-hex or too long text throws,
+        ' and the SET and GET handlers answer with a message.
         Return Convert.ToInt32(value, 16)
     End Function
     Private Function decToHex(ByVal value As String) As String

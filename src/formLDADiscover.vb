@@ -371,9 +371,10 @@ Public Class formLDADiscover
 
                 For row As UInt16 = 0 To dgDevices.Rows.Count - 1
                     lastseenStr = dgDevices.Rows(row).Cells(CELL_LASTSEEN).Value
-                    ' Last seen holds only a time of day. Parsing it yields today's date, so
-                    ' elapsed is measured from that time today.
+                    ' Last seen holds only a time of day. Parsing it yields today's date; a time
+                    ' later than now was heard yesterday, before midnight.
                     lastseen = DateTime.ParseExact(lastseenStr, "H:m:s", cellTime)
+                    If lastseen > DateTime.Now Then lastseen = lastseen.AddDays(-1)
                     elapsed = (DateTime.Now - lastseen)
                     ' A device not heard from for more than 5 s turns red. It turns black again on
                     ' its next reply.

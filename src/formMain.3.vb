@@ -283,9 +283,10 @@ Partial Public Class formMain
             End If
         End If
 
-' Reached both on normal exit and on error.
+' Reached both on normal exit and on error; after an error the exit timer still ends the change.
 err:
         recursivo = False
+        If changingModelRunning Then tmrExitChangeModel.Start()
     End Sub
 
     Private Sub chkEnableCobraNetTXPrio_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkEnableCobraNetTXPrio.CheckedChanged
@@ -463,6 +464,7 @@ finConnect:
         On Error Resume Next
         If (SaveFileDialog.ShowDialog() = DialogResult.OK) Then
             zes.foSetSaveFilePreset(SaveFileDialog.FileName)
+            If Err.Number <> 0 Then MsgBox(Err.Description, MsgBoxStyle.Information, Me.Text)
         End If
 
     End Sub
@@ -475,10 +477,13 @@ finConnect:
             ' Returns before the timer is stopped, so the refresh timer is left running.
             If Automatico = True Then Exit Sub
             tmrRefresco.Stop()
-            ' Any state other than 1 is shown as a model mismatch. The output count in the message
-            ' is 4 minus numInputs, so 3 inputs gives 1 output.
+            ' A file that cannot be loaded shows the error; any other state than 1 is shown as a
+            ' model mismatch. The output count in the message is 4 minus numInputs, so 3 inputs
+            ' gives 1 output.
             If zes.foSetLoadFilePreset(OpenFileDialog.FileName, numInputs)("state") <> 1 Then
-                If currLang = "es-ES" Then
+                If Err.Number <> 0 Then
+                    MsgBox(Err.Description, MsgBoxStyle.Information, Me.Text)
+                ElseIf currLang = "es-ES" Then
                     MsgBox("Para poder cargar esta configuración," & vbCrLf & "debe cambiar el modelo a " & numInputs.ToString & " entradas x " & (4 - numInputs).ToString & " salidas.", MsgBoxStyle.Information, Me.Text)
                 Else
                     MsgBox("To be able to load selected configuration," & vbCrLf & "device model must be set to " & numInputs.ToString & " inputs x " & (4 - numInputs).ToString & " outputs.", MsgBoxStyle.Information, Me.Text)

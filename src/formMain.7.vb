@@ -342,13 +342,14 @@ Partial Public Class formMain
         Next
 
         If selectedSourceLocation Is Nothing Then
+            Automatico = init
             Exit Sub
         End If
 
         For pos2 As Integer = 0 To advMatrixLines.Count - 1
             ' A line belongs to the selected source when its start Y equals that button's vertical
-            ' centre, which is the same formula MatrixAdvancedMakeRouteLine uses for Y1.
-            If CType(advMatrixLines(pos2), LineShape).Y1 = selectedSourceLocation.Location.Y + (selectedSourceLocation.Height / 2) Then
+            ' centre, rounded as MatrixAdvancedMakeRouteLine stores it in the integer Y1.
+            If CType(advMatrixLines(pos2), LineShape).Y1 = CInt(selectedSourceLocation.Location.Y + (selectedSourceLocation.Height / 2)) Then
                 CType(advMatrixLines(pos2), LineShape).BorderColor = Color.Navy
 
                 If CType(advMatrixLines(pos2), LineShape).Visible Then

@@ -112,6 +112,9 @@ Public Class NetworkToolsTests
         Dim unit As Unit = StartUnits("127.0.0.41,1.05")(0)
         Dim a As New formAdauTool()
         a.Show()
+        a.txtIP.Text = "127.0.0.x"
+        Assert.Equal({"La dirección IP no es válida."}, Answering(DialogResult.OK, Sub() a.cmdConectar.PerformClick()))
+        Assert.False(a.pComandos.Enabled)
         a.txtIP.Text = "127.0.0.41"
         a.cmdConectar.PerformClick()
         Assert.True(WaitFor(Function() a.Text = "Equipo Conectado"))
@@ -125,6 +128,11 @@ Public Class NetworkToolsTests
         a.lstDispositivo.SelectedIndex = 0
         a.cmdGet.PerformClick()
         Assert.True(WaitFor(Function() a.txtDatosGet.Text = "0x0"))
+        ' Text that is not a hexadecimal number, or too long for one, is answered, not sent.
+        a.txtDireccionSet.Text = "zz"
+        Assert.Equal({"Dirección y Datos tienen que ser números hexadecimales."}, Answering(DialogResult.OK, Sub() a.cmdSet.PerformClick()))
+        a.txtDireccionGet.Text = "123456789"
+        Assert.Equal({"La dirección tiene que ser un número hexadecimal."}, Answering(DialogResult.OK, Sub() a.cmdGet.PerformClick()))
         a.txtDireccionGet.Text = ""
         Assert.Equal({"Tiene que rellenar el campo Dirección."}, Answering(DialogResult.OK, Sub() a.cmdGet.PerformClick()))
         a.cmdDesconectar.PerformClick()
