@@ -384,4 +384,5 @@ Partial Class formMain
     Friend WithEvents RectangleShape2 As Microsoft.VisualBasic.PowerPacks.RectangleShape
     Friend WithEvents tmrExitChangeModel As Timer
     Friend WithEvents panelAcciones As Panel
+    Friend WithEvents LabelMELDARELDiscoverTool As System.Windows.Forms.Label
 End Class
