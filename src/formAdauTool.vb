@@ -77,7 +77,7 @@ Public Class formAdauTool
         End If
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub formAdauTool_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         pComandos.Enabled = False
         ' Preselects DSP 1 so SET and GET have a device without a click.
         lstDispositivo.SelectedIndex = 0

@@ -208,9 +208,9 @@ Public Class formLDADiscover
         Dim mac As String
         mac = dgDevices.SelectedRows(0).Cells(CELL_MAC).Value
 
-        Dim ansver As Windows.Forms.DialogResult
-        ansver = MessageBox.Show("This action will clear all device configuration and load its factory default values. Confirm?", "Factory Reset", MessageBoxButtons.OKCancel, MessageBoxIcon.Exclamation)
-        If ansver = Windows.Forms.DialogResult.OK Then
+        Dim answer As Windows.Forms.DialogResult
+        answer = MessageBox.Show("This action will clear all device configuration and load its factory default values. Confirm?", "Factory Reset", MessageBoxButtons.OKCancel, MessageBoxIcon.Exclamation)
+        If answer = Windows.Forms.DialogResult.OK Then
             ldaDisc.HardReset(mac, checkUnicastSend.Checked)
         End If
 
@@ -348,10 +348,10 @@ Public Class formLDADiscover
     ''' <summary>
     ''' Runs every 500 ms while auto discovery is on. The timer stops during the work and restarts
     ''' only if the box is still checked, so ticks never overlap. On Error sends any failure, such
-    ''' as a bad time string, to the restart at L1.
+    ''' as a bad time string, to the restart at Fin.
     ''' </summary>
     Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs) Handles Timer1.Tick
-        On Error GoTo L1
+        On Error GoTo Fin
         Static countSend As Byte = 0
         Dim lastseenStr As String
         Dim lastseen As DateTime
@@ -389,7 +389,7 @@ Public Class formLDADiscover
             End If
         End If
 
-L1:
+Fin:
         If chkAutoDiscover.Checked Then
             Timer1.Start()
         End If

@@ -24,8 +24,8 @@ Public Class formLangSelector
         ' window opened below.
         autoClose = True
 
-        Dim mener As formMain = New formMain(lang)
-        mener.Show()
+        Dim mainForm As formMain = New formMain(lang)
+        mainForm.Show()
     End Sub
 
     ''' <summary>
@@ -52,12 +52,12 @@ Public Class formLangSelector
     Private Sub btnEsp_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnEsp.Click
         On Error Resume Next
         Dim iniFilePath As String = IO.Path.Combine(IO.Path.GetFullPath(IO.Path.GetDirectoryName(Application.ExecutablePath)), "config.ini")
-        Dim mener As formMain
+        Dim mainForm As formMain
 
         ' Saved first so the next start reads this choice.
         formMain.IniFileSetKey(iniFilePath, "APPCONFIG", "lang", spanish_id)
-        mener = New formMain(spanish_id)
-        mener.Show()
+        mainForm = New formMain(spanish_id)
+        mainForm.Show()
 
         Me.Close()
     End Sub
@@ -65,11 +65,11 @@ Public Class formLangSelector
     Private Sub btnEng_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnEng.Click
         On Error Resume Next
         Dim iniFilePath As String = IO.Path.Combine(IO.Path.GetFullPath(IO.Path.GetDirectoryName(Application.ExecutablePath)), "config.ini")
-        Dim mener As formMain
+        Dim mainForm As formMain
 
         formMain.IniFileSetKey(iniFilePath, "APPCONFIG", "lang", english_id)
-        mener = New formMain(english_id)
-        mener.Show()
+        mainForm = New formMain(english_id)
+        mainForm.Show()
 
         Me.Close()
     End Sub

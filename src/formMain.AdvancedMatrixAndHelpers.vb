@@ -332,16 +332,16 @@ Partial Public Class formMain
         Dim init As Boolean = Automatico
         Automatico = True
 
-        Dim selectedSourceLocation As RadioButton = Nothing
+        Dim selectedSource As RadioButton = Nothing
 
         For pos1 As Integer = 0 To advMatrixInputsRb.Count - 1
             If CBool(advMatrixInputsRb(pos1).Checked) Then
-                selectedSourceLocation = advMatrixInputsRb(pos1)
+                selectedSource = advMatrixInputsRb(pos1)
                 Exit For
             End If
         Next
 
-        If selectedSourceLocation Is Nothing Then
+        If selectedSource Is Nothing Then
             Automatico = init
             Exit Sub
         End If
@@ -349,7 +349,7 @@ Partial Public Class formMain
         For pos2 As Integer = 0 To advMatrixLines.Count - 1
             ' A line belongs to the selected source when its start Y equals that button's vertical
             ' centre, rounded as MatrixAdvancedMakeRouteLine stores it in the integer Y1.
-            If CType(advMatrixLines(pos2), LineShape).Y1 = CInt(selectedSourceLocation.Location.Y + (selectedSourceLocation.Height / 2)) Then
+            If CType(advMatrixLines(pos2), LineShape).Y1 = CInt(selectedSource.Location.Y + (selectedSource.Height / 2)) Then
                 CType(advMatrixLines(pos2), LineShape).BorderColor = Color.Navy
 
                 If CType(advMatrixLines(pos2), LineShape).Visible Then

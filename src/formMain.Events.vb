@@ -591,7 +591,7 @@ finConnect:
         ActualizaModelo(modelInputsCount, modelOutputsCount, True)
     End Sub
 
-    Private Sub SelecccionIdioma(sender As Object, e As EventArgs) Handles btnLanguage.Click
+    Private Sub SeleccionIdioma(sender As Object, e As EventArgs) Handles btnLanguage.Click
         On Error Resume Next
         Dim langForm As New formLangSelector(True)
         langForm.Icon = Me.Icon

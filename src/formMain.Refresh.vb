@@ -7,17 +7,17 @@ Partial Public Class formMain
 	''' Runs on each refresh tick and copies the connected unit's state into the controls.
 	''' </summary>
 	Private Sub tmrRefresco_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tmrRefresco.Tick
-		' Static keeps the flag between ticks. It is set before any work and cleared at L6, so a
+		' Static keeps the flag between ticks. It is set before any work and cleared at Fin, so a
 		' tick that arrives while another is still running returns at once.
-		Static Dialing As Boolean
+		Static refreshRunning As Boolean
 		
 		Dim iOut As Byte
 		
-		' Any failure jumps to L6. The controls after the failing line keep their old values for
+		' Any failure jumps to Fin. The controls after the failing line keep their old values for
 		' this tick, but both flags are still reset.
-		On Error GoTo L6
+		On Error GoTo Fin
 		
-		If Dialing = True Then
+		If refreshRunning = True Then
 			Exit Sub
 		End If
 		
@@ -30,8 +30,8 @@ Partial Public Class formMain
         End If
 
 		
-		Dialing = True
-		' Set before any control is written and cleared only at L6, so it covers every assignment
+		refreshRunning = True
+		' Set before any control is written and cleared only at Fin, so it covers every assignment
 		' below, including the ones made inside ActualizaModelo.
 		Automatico = True
         ' The selection is read once, so the whole tick uses the same input and output channel.
@@ -305,10 +305,10 @@ Partial Public Class formMain
 		
 		Me.txtLog.Text = zes.fsGetZES22Log
 		
-' Reached at the normal end and after an error, so Automatico and Dialing are always cleared.
-L6: 
+' Reached at the normal end and after an error, so Automatico and refreshRunning are always cleared.
+Fin: 
 		Automatico = False
-		Dialing = False
+		refreshRunning = False
 	End Sub
 	
 	''' <summary>
@@ -327,9 +327,9 @@ L6:
 	''' </summary>
 	Private Sub ActualizaModelo(ByVal entradas As Byte, ByVal salidas As Byte, Optional ByVal actualizaChecks As Boolean = True)
 		'Revisar si es necesario desplegar las controles de acuerdo al modelo
-		On Error GoTo L0
+		On Error GoTo Fin
 		
-		' The caller's Automatico value is saved and restored at L0, even after an error, so a
+		' The caller's Automatico value is saved and restored at Fin, even after an error, so a
 		' call from the refresh tick leaves it True.
 		Dim temp As Boolean = Automatico
 		Automatico = True
@@ -387,7 +387,7 @@ L6:
 			ActualizaEtiquetasES()
 		End If
 		
-L0: 
+Fin: 
 		Automatico = temp
 	End Sub
 End Class

@@ -15,7 +15,7 @@ Partial Public Class formMain
     Private Sub ActualizaFlechas()
         On Error Resume Next
 
-        Static raiseMapaCreciente As Boolean = True
+        Static primeraVez As Boolean = True
         Dim p() As Byte
         Dim i As Integer
 
@@ -32,14 +32,14 @@ Partial Public Class formMain
 
         ' The line ends are set once, from the first layout while connected, because this flag is
         ' Static. Later calls move only Y1. If controls move after that, these positions go stale.
-        If raiseMapaCreciente Then
+        If primeraVez Then
             For i = 0 To 3
                 lineasSimpleMode.Item(i).X1 = rbEntradas(i).Location.X + rbEntradas(i).Width + 1
                 lineasSimpleMode.Item(i).Y1 = rbEntradas(i).Location.Y + 10
                 lineasSimpleMode.Item(i).X2 = chkSalidas(i).Location.X - 3
                 lineasSimpleMode.Item(i).Y2 = rbEntradas(i).Location.Y + 10
             Next
-            raiseMapaCreciente = False
+            primeraVez = False
         End If
         For i = 0 To 3
             If i < modelOutputsCount Then

@@ -31,13 +31,13 @@ Partial Public Class formMain
         Me.InitializeComponent()
     End Sub
 
-    Private Sub Form1_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub formMain_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Activated
         ' Automatico starts True, so every handler below returns before sending while the form is
         ' being set up. Once the form is first activated, control changes are sent to the unit.
         Automatico = False
     End Sub
 
-    Private Sub Form1_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub formMain_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         On Error Resume Next
         ' The form is hidden first so it does not stay on screen while the connection closes.
         ' Under On Error Resume Next, a failing pClose still lets the field be cleared and the
@@ -53,7 +53,7 @@ Partial Public Class formMain
     Dim Automatico As Boolean = True
     Dim Conectado As Boolean = False
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub formMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Application start path
         Dim applicationPath As String = System.IO.Path.GetFullPath(System.IO.Path.GetDirectoryName(System.Windows.Forms.Application.ExecutablePath))
         Dim iniFilePath As String = System.IO.Path.Combine(applicationPath, INI_FILENAME)
