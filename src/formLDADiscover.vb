@@ -35,8 +35,8 @@ Public Class formLDADiscover
     End Sub
 
     Private Sub form_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        ' 27 is Esc. KeyPreview lets the form see it before the focused control.
-        If e.KeyCode = 27 Then
+        ' KeyPreview lets the form see Esc before the focused control.
+        If e.KeyCode = Keys.Escape Then
             Me.Close()
         End If
     End Sub
@@ -218,7 +218,6 @@ Public Class formLDADiscover
     End Sub
 
     Private Sub btnSetIP_Click(sender As System.Object, e As System.EventArgs) Handles btnSetIP.Click
-        Dim oldIP As String
         Dim newIP As String
         Dim mac As String
 
@@ -242,7 +241,6 @@ Public Class formLDADiscover
         End If
 
         mac = dgDevices.SelectedRows(0).Cells(CELL_MAC).Value
-        oldIP = dgDevices.SelectedRows(0).Cells(CELL_IP).Value
         newIP = textNewIP.Text
 
         ' The device is addressed by the MAC of the selected row.
@@ -255,7 +253,6 @@ Public Class formLDADiscover
 
         If textIP.Text IsNot Nothing Then
             If System.Net.IPAddress.TryParse(textIP.Text, IP) Then
-                IP = Nothing
                 Return True
             End If
         End If
@@ -267,7 +264,6 @@ Public Class formLDADiscover
 
         If textNewIP.Text IsNot Nothing Then
             If System.Net.IPAddress.TryParse(textNewIP.Text, IP) Then
-                IP = Nothing
                 Return True
             End If
         End If
@@ -355,7 +351,6 @@ Public Class formLDADiscover
         Static countSend As Byte = 0
         Dim lastseenStr As String
         Dim lastseen As DateTime
-        Dim cellTime As DateTimeFormatInfo
         Dim elapsed As TimeSpan
 
         Timer1.Stop()
@@ -373,7 +368,7 @@ Public Class formLDADiscover
                     lastseenStr = dgDevices.Rows(row).Cells(CELL_LASTSEEN).Value
                     ' Last seen holds only a time of day. Parsing it yields today's date; a time
                     ' later than now was heard yesterday, before midnight.
-                    lastseen = DateTime.ParseExact(lastseenStr, "H:m:s", cellTime)
+                    lastseen = DateTime.ParseExact(lastseenStr, "H:m:s", Nothing)
                     If lastseen > DateTime.Now Then lastseen = lastseen.AddDays(-1)
                     elapsed = (DateTime.Now - lastseen)
                     ' A device not heard from for more than 5 s turns red. It turns black again on

@@ -1,16 +1,16 @@
 Public Class formLangSelector
     Public Const english_id As String = "en-GB"
     Public Const spanish_id As String = "es-ES"
-    Dim autoClose As String = False
+    Dim autoClose As Boolean = False
 
     Public Sub New()
         On Error Resume Next
         ' Este llamado es exigido por el diseñador.
         InitializeComponent()
-        Dim iniFilePath As String = IO.Path.Combine(IO.Path.GetFullPath(IO.Path.GetDirectoryName(Application.ExecutablePath)), "config.ini")
+        Dim iniFilePath As String = IO.Path.Combine(IO.Path.GetFullPath(IO.Path.GetDirectoryName(Application.ExecutablePath)), formMain.INI_FILENAME)
         Dim lang As String = Nothing
 
-        If formMain.IniFileGetKey(iniFilePath, "APPCONFIG", "lang", lang) = False Then
+        If formMain.IniFileGetKey(iniFilePath, formMain.INI_SECTION, formMain.INI_KEY_LANGUAGE, lang) = False Then
             lang = english_id
         Else
             ' A saved value other than the two supported ids falls back to English, as does a
@@ -51,11 +51,11 @@ Public Class formLangSelector
 
     Private Sub btnEsp_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnEsp.Click
         On Error Resume Next
-        Dim iniFilePath As String = IO.Path.Combine(IO.Path.GetFullPath(IO.Path.GetDirectoryName(Application.ExecutablePath)), "config.ini")
+        Dim iniFilePath As String = IO.Path.Combine(IO.Path.GetFullPath(IO.Path.GetDirectoryName(Application.ExecutablePath)), formMain.INI_FILENAME)
         Dim mainForm As formMain
 
         ' Saved first so the next start reads this choice.
-        formMain.IniFileSetKey(iniFilePath, "APPCONFIG", "lang", spanish_id)
+        formMain.IniFileSetKey(iniFilePath, formMain.INI_SECTION, formMain.INI_KEY_LANGUAGE, spanish_id)
         mainForm = New formMain(spanish_id)
         mainForm.Show()
 
@@ -64,10 +64,10 @@ Public Class formLangSelector
 
     Private Sub btnEng_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnEng.Click
         On Error Resume Next
-        Dim iniFilePath As String = IO.Path.Combine(IO.Path.GetFullPath(IO.Path.GetDirectoryName(Application.ExecutablePath)), "config.ini")
+        Dim iniFilePath As String = IO.Path.Combine(IO.Path.GetFullPath(IO.Path.GetDirectoryName(Application.ExecutablePath)), formMain.INI_FILENAME)
         Dim mainForm As formMain
 
-        formMain.IniFileSetKey(iniFilePath, "APPCONFIG", "lang", english_id)
+        formMain.IniFileSetKey(iniFilePath, formMain.INI_SECTION, formMain.INI_KEY_LANGUAGE, english_id)
         mainForm = New formMain(english_id)
         mainForm.Show()
 

@@ -2,10 +2,8 @@ Imports System.Drawing
 Imports System.IO
 Imports System.Threading
 Imports System.Windows.Forms
-Imports MELDAREL.Communication
 Imports MELDAREL.Device
 Imports Microsoft.VisualBasic.PowerPacks
-Imports MELDAREL.AdvancedTypes
 Partial Public Class formMain
     Inherits System.Windows.Forms.Form
 
@@ -55,8 +53,7 @@ Partial Public Class formMain
         End If
 
         Dim outPos As Integer, inPos As Integer
-        Dim info As ZES22.sZES22_INFO = zes.Info
-        Dim cobranet As ZES22.sZES22_COBRANET = info.Cobranet
+        Dim cobranet As ZES22.sZES22_COBRANET = zes.Info.Cobranet
 
         ' Route index 0 to 7 uses the same control position. Indices 8 to 15 use intPos - 8 + 4,
         ' so 8 gives 4 and 15 gives 11.
@@ -335,7 +332,7 @@ Partial Public Class formMain
         Dim selectedSource As RadioButton = Nothing
 
         For pos1 As Integer = 0 To advMatrixInputsRb.Count - 1
-            If CBool(advMatrixInputsRb(pos1).Checked) Then
+            If advMatrixInputsRb(pos1).Checked Then
                 selectedSource = advMatrixInputsRb(pos1)
                 Exit For
             End If

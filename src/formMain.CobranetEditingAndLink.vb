@@ -263,7 +263,6 @@ Fin:
     End Sub
     Private Sub ProcessSimpleMatrixCobranetOutputEdition(ByVal sender As Object)
         On Error GoTo Fin
-        Static settingOutputBundles As Boolean = False
 
         Dim bundle As UInt16
         Dim channel As Byte
@@ -280,7 +279,6 @@ Fin:
         If Not Me.simpleMatrixCobranetOutputItemEdited Then Exit Sub
 
         simpleMatrixCobranetOutputItemEdited = False
-        settingOutputBundles = True
 
         For i As Integer = 0 To 3
             If sender.Equals(Me.txtSimpleCnOutBundles(i)) Or sender.Equals(Me.txtSimpleCnOutChannels(i)) Then
@@ -404,7 +402,6 @@ Fin:
         Next
 
 Fin:
-        settingOutputBundles = False
     End Sub
 
     Private Sub tmrConectado_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrConectado.Tick

@@ -1,5 +1,4 @@
 Imports MELDAREL.Device
-Imports ZES22_DLL
 
 Partial Public Class formMain
     Inherits System.Windows.Forms.Form
@@ -213,10 +212,8 @@ Partial Public Class formMain
     'Cambio de modelo
     Private Sub ModeSelect_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rb04.CheckedChanged, rb13.CheckedChanged, rb22.CheckedChanged, rb31.CheckedChanged, rb40.CheckedChanged
         On Error GoTo err
-        Static recursivo As Boolean = False
         Dim numEntradas As Byte
         Dim numSalidas As Byte
-        Dim tmrWaitForDevice As Date
 
         If Automatico = True Then Exit Sub
         If changingModelRunning = True Then Exit Sub
@@ -224,7 +221,6 @@ Partial Public Class formMain
         ' newly checked one goes on.
         If Not sender.Checked Then Exit Sub
 
-        recursivo = True
         ' Inputs plus outputs always add up to 4.
         If rb40.Checked = True Then
             numEntradas = 4
@@ -250,7 +246,6 @@ Partial Public Class formMain
             tmrRefresco.Stop()
             SetFormItemsEnable(False)
             ActualizaModelo(numEntradas, numSalidas, True)
-            tmrWaitForDevice = Date.Now.AddSeconds(8)
 
             ' The input count is written before the reset, with a 300 ms pause that blocks the UI
             ' thread, so the reset follows the write.
@@ -258,7 +253,7 @@ Partial Public Class formMain
             Threading.Thread.Sleep(300)
             zes.foSetSoftwareReset()
 
-            ' 8000 ms matches the 8 seconds given to the device to come back after the reset.
+            ' The device is given 8 seconds to come back after the reset.
             tmrExitChangeModel.Interval = 8000
             tmrExitChangeModel.Start()
 
@@ -285,7 +280,6 @@ Partial Public Class formMain
 
 ' Reached both on normal exit and on error; after an error the exit timer still ends the change.
 err:
-        recursivo = False
         If changingModelRunning Then tmrExitChangeModel.Start()
     End Sub
 
@@ -320,7 +314,7 @@ err:
     Private Sub txtIP_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtIP.KeyPress
         ' Enter in the IP box acts like the connect button; marking it handled stops the key from
         ' going on to the text box.
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             btnConnect_Click(Nothing, Nothing)
             e.Handled = True
         End If

@@ -175,7 +175,7 @@ Partial Public Class formMain
 
         If (versionStr.Length = 4) Then
 
-            Me.Text = Me.modelName + " Setup v" + versionStr(0).ToString() + "." + versionStr(1).ToString()
+            Me.Text = Me.modelName + " Setup v" + versionStr(0) + "." + versionStr(1)
 
         Else
             Me.Text = Me.modelName + " Setup v" + Application.ProductVersion()
