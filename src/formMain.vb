@@ -4,10 +4,6 @@ Imports System.IO
 Partial Public Class formMain
     '/// INI File config constants
     Public Const INI_FILENAME As String = "config.ini"
-    ''' <summary>
-    ''' Values saved under an older section or key name are no longer found once any of these
-    ''' strings changes.
-    ''' </summary>
     Public Const INI_SECTION As String = "APPCONFIG"
     ' KEYS RELATIVE TO INI SECTION
     Public Const INI_KEY_MODEL As String = "model"
@@ -37,10 +33,6 @@ Partial Public Class formMain
 
     ' Cobranet simple graphical input panels 
     Private panelsCobranetInputs As ArrayList
-    ''' <summary>
-    ''' ArrayList is untyped, so each item comes back as Object and needs a cast to its control type
-    ''' before use.
-    ''' </summary>
     Private labelsCobranetInputs As ArrayList
 
     ' Cobranet simple graphical output panels
@@ -71,9 +63,6 @@ Partial Public Class formMain
 
     Private controlAvanzado As Boolean
 
-    ''' <summary>
-    ''' Boolean fields start as False until set.
-    ''' </summary>
     Private sistemaIniciado As Boolean
 
     ' String con el codigo de idioma seleccionado
@@ -82,16 +71,10 @@ Partial Public Class formMain
     ' /// MATRIX CONTROLS VARIABLES
     ' Currently selected cobranet matrix input channel
     Private curSelectedInputCh As Integer
-    ''' <summary>
-    ''' Like the input channel above, this starts at 0 until assigned.
-    ''' </summary>
     Private curSelectedOutputCh As Integer
 
     ' Dynamic selected model inputs and outputs
     Private modelInputsCount As Integer
-    ''' <summary>
-    ''' Both counts start at 0 until assigned, so a loop bounded by them does nothing before then.
-    ''' </summary>
     Private modelOutputsCount As Integer
 
     ' Output slots for selecting for matrix view
@@ -101,8 +84,5 @@ Partial Public Class formMain
     ' Modelo de la gama
     Private modelName As String
 
-    ''' <summary>
-    ''' Starts as False until set.
-    ''' </summary>
     Private changingModelRunning As Boolean
 End Class

@@ -1,4 +1,4 @@
-' Each job of the main window's settings, through its controls against a stand-in unit.
+' Each group of the main window's settings, through its controls against a stand-in unit.
 Public Class SettingsTests
     Inherits ConnectedMainTests
 
