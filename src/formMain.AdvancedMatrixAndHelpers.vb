@@ -326,7 +326,7 @@ Partial Public Class formMain
     Private Sub UpdateAdvancedMatrixSelectedSource()
         ' The previous value is saved and Automatico is set, so the Checked changes below are
         ' treated as internal.
-        Dim init As Boolean = Automatico
+        Dim previo As Boolean = Automatico
         Automatico = True
 
         Dim selectedSource As RadioButton = Nothing
@@ -339,7 +339,7 @@ Partial Public Class formMain
         Next
 
         If selectedSource Is Nothing Then
-            Automatico = init
+            Automatico = previo
             Exit Sub
         End If
 
@@ -359,7 +359,7 @@ Partial Public Class formMain
                 advMatrixOutputsChk(pos2).Checked = False
             End If
         Next
-        Automatico = init
+        Automatico = previo
     End Sub
 
     Private Sub UpdateActiveSlots()

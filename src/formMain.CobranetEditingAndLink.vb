@@ -3,7 +3,7 @@ Partial Public Class formMain
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub dgOutputSubmaps_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgCobranetAdvOutputs.CellValueChanged
+    Private Sub dgCobranetAdvOutputs_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgCobranetAdvOutputs.CellValueChanged
         ' Any runtime error jumps to Fin, so the refresh timer is always restarted.
         On Error GoTo Fin
 
@@ -13,9 +13,9 @@ Partial Public Class formMain
         Dim slots(-1) As Byte
         Dim newBundle As UInt16
         Dim newSubmap As Byte
-        Dim strSubmap, msg, slotsStr, bundleStr As String
-        msg = String.Empty
-        slotsStr = String.Empty
+        Dim strSubmap, caption, message As String
+        caption = String.Empty
+        message = String.Empty
         strSubmap = dgCobranetAdvOutputs.Rows(e.RowIndex).Cells(e.ColumnIndex).Value
         If strSubmap Is Nothing Then strSubmap = strNoneText
         Me.tmrRefresco.Stop()
@@ -54,49 +54,49 @@ Partial Public Class formMain
                 End If
                 If slots.Length > 0 Then
                     If Me.currLang = "es-ES" Then
-                        msg = "Advertencia"
+                        caption = "Advertencia"
                         If slots.Length = 1 Then
-                            slotsStr = "El bundle " + newBundle.ToString() + " ya está en uso en el slot " + slots(0).ToString()
+                            message = "El bundle " + newBundle.ToString() + " ya está en uso en el slot " + slots(0).ToString()
                         Else
-                            slotsStr = "El bundle " + newBundle.ToString() + " ya está en uso en los slots "
+                            message = "El bundle " + newBundle.ToString() + " ya está en uso en los slots "
                             ' Slots are joined with commas and the last pair with "y". For
                             ' example, slots 1, 3 and 4 give "1, 3 y 4".
                             For i As Integer = 0 To slots.Length - 1
-                                slotsStr += slots(i).ToString()
+                                message += slots(i).ToString()
                                 If i < slots.Length - 2 Then
-                                    slotsStr += ", "
+                                    message += ", "
                                 ElseIf i < slots.Length - 1 Then
-                                    slotsStr += " y "
+                                    message += " y "
                                 End If
                             Next
                         End If
-                        slotsStr += "."
-                        slotsStr += vbCrLf & "Si sigue adelante esta configuración será eliminada."
-                        slotsStr += vbCrLf
-                        slotsStr += vbCrLf & "¿Desea continuar de todas formas?"
+                        message += "."
+                        message += vbCrLf & "Si sigue adelante esta configuración será eliminada."
+                        message += vbCrLf
+                        message += vbCrLf & "¿Desea continuar de todas formas?"
                     Else
-                        msg = "Warning"
+                        caption = "Warning"
                         If slots.Length = 1 Then
-                            slotsStr = "Bundle " + newBundle.ToString() + " is already in use on slot " + slots(0).ToString()
+                            message = "Bundle " + newBundle.ToString() + " is already in use on slot " + slots(0).ToString()
                         Else
-                            slotsStr = "Bundle " + newBundle.ToString() + " is already in use on slots "
+                            message = "Bundle " + newBundle.ToString() + " is already in use on slots "
                             ' Same joining as the Spanish text. For example, slots 2 and 4 give "2
                             ' and 4".
                             For i As Integer = 0 To slots.Length - 1
-                                slotsStr += slots(i).ToString()
+                                message += slots(i).ToString()
                                 If i < slots.Length - 2 Then
-                                    slotsStr += ", "
+                                    message += ", "
                                 ElseIf i < slots.Length - 1 Then
-                                    slotsStr += " and "
+                                    message += " and "
                                 End If
                             Next
                         End If
-                        slotsStr += "."
-                        slotsStr += vbCrLf & "If you go on this configuration will be overwritten."
-                        slotsStr += vbCrLf
-                        slotsStr += vbCrLf & "Continue anyway?"
+                        message += "."
+                        message += vbCrLf & "If you go on this configuration will be overwritten."
+                        message += vbCrLf
+                        message += vbCrLf & "Continue anyway?"
                     End If
-                    If MessageBox.Show(slotsStr, msg, MessageBoxButtons.OKCancel, MessageBoxIcon.Exclamation) = Windows.Forms.DialogResult.Cancel Then
+                    If MessageBox.Show(message, caption, MessageBoxButtons.OKCancel, MessageBoxIcon.Exclamation) = Windows.Forms.DialogResult.Cancel Then
                         ' Cancel skips every write, so no slot on the device is changed.
                         GoTo Fin
                     End If
@@ -165,7 +165,7 @@ Fin:
         End If
         Me.tmrRefresco.Start()
     End Sub
-    Private Sub rbMatrixAdvIn1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbMatrixAdvIn1.CheckedChanged, rbMatrixAdvIn2.CheckedChanged, rbMatrixAdvIn3.CheckedChanged, rbMatrixAdvIn4.CheckedChanged, rbMatrixAdvIn5.CheckedChanged, rbMatrixAdvIn6.CheckedChanged, rbMatrixAdvIn7.CheckedChanged, rbMatrixAdvIn8.CheckedChanged, rbMatrixAdvIn9.CheckedChanged, rbMatrixAdvIn10.CheckedChanged, rbMatrixAdvIn11.CheckedChanged, rbMatrixAdvIn12.CheckedChanged
+    Private Sub rbMatrixAdvIn_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbMatrixAdvIn1.CheckedChanged, rbMatrixAdvIn2.CheckedChanged, rbMatrixAdvIn3.CheckedChanged, rbMatrixAdvIn4.CheckedChanged, rbMatrixAdvIn5.CheckedChanged, rbMatrixAdvIn6.CheckedChanged, rbMatrixAdvIn7.CheckedChanged, rbMatrixAdvIn8.CheckedChanged, rbMatrixAdvIn9.CheckedChanged, rbMatrixAdvIn10.CheckedChanged, rbMatrixAdvIn11.CheckedChanged, rbMatrixAdvIn12.CheckedChanged
         If Not Me.sistemaIniciado Then Exit Sub
 
         Me.UpdateAdvancedMatrixSelectedSource()
@@ -269,11 +269,11 @@ Fin:
         Dim subMap As Byte
         Dim index As Integer = -1
         subMap = 0
-        Dim oldBundleDisabled As Byte
-        oldBundleDisabled = 0
-        Dim freeBundles(-1) As Byte
-        Dim oldBundle As Byte
-        oldBundle = 0
+        Dim slotWithBundle As Byte
+        slotWithBundle = 0
+        Dim freeSlots(-1) As Byte
+        Dim oldSlot As Byte
+        oldSlot = 0
 
         If Automatico Or Not Me.sistemaIniciado Then Exit Sub
         If Not Me.simpleMatrixCobranetOutputItemEdited Then Exit Sub
@@ -314,7 +314,7 @@ Fin:
         For i As Byte = 1 To 4 'calculo el slot en el que está asignada esta subred
             For k As Byte = 1 To 8
                 If zes.Info.Cobranet.ucCM2_TxSubMap(i - 1, k - 1) = subMap Then
-                    oldBundle = i
+                    oldSlot = i
                     Exit For
                 End If
             Next
@@ -325,8 +325,8 @@ Fin:
             ' A slot is free if its bundle is 0 or if every channel submap in it is 0 or this
             ' subMap. For example, a slot whose channels map only to this subMap counts as free.
             If zes.Info.Cobranet.usCM2_TxBundle(i - 1) = 0 Then
-                ReDim Preserve freeBundles(freeBundles.Length)
-                freeBundles(freeBundles.Length - 1) = i
+                ReDim Preserve freeSlots(freeSlots.Length)
+                freeSlots(freeSlots.Length - 1) = i
             Else
                 Dim subMapFree As Boolean = True
                 For k As Byte = 1 To 8
@@ -336,8 +336,8 @@ Fin:
                     End If
                 Next
                 If subMapFree Then
-                    ReDim Preserve freeBundles(freeBundles.Length)
-                    freeBundles(freeBundles.Length - 1) = i
+                    ReDim Preserve freeSlots(freeSlots.Length)
+                    freeSlots(freeSlots.Length - 1) = i
                 End If
             End If
 
@@ -345,10 +345,10 @@ Fin:
 
         ' The first slot already carrying the requested bundle is reused as the target.
         If bundle > 0 Then
-            oldBundleDisabled = 0
+            slotWithBundle = 0
             For i As Byte = 1 To 4
                 If zes.Info.Cobranet.usCM2_TxBundle(i - 1) = bundle Then
-                    oldBundleDisabled = i
+                    slotWithBundle = i
                     Exit For
                 End If
             Next
@@ -373,11 +373,11 @@ Fin:
         If bundle = 0 Or channel = 0 Then
             targetSlot = 0
         Else
-            If oldBundleDisabled > 0 Then
-                targetSlot = oldBundleDisabled
+            If slotWithBundle > 0 Then
+                targetSlot = slotWithBundle
             Else
-                If freeBundles.Length > 0 Then
-                    targetSlot = freeBundles(0)
+                If freeSlots.Length > 0 Then
+                    targetSlot = freeSlots(0)
                 Else
                     targetSlot = subMap
                 End If
@@ -392,7 +392,7 @@ Fin:
 
 
         'libero los bundles libres que no se usaron
-        For Each item In freeBundles
+        For Each item In freeSlots
             ' Free slots that were not chosen get bundle 0. This includes slots that were free
             ' only because their mapping to this subMap was just cleared.
             If Not item = targetSlot Then

@@ -11,7 +11,7 @@ Partial Public Class formMain
 		' tick that arrives while another is still running returns at once.
 		Static refreshRunning As Boolean
 		
-		Dim iOut As Byte
+		Dim matrixSource As Byte
 		
 		' Any failure jumps to Fin. The controls after the failing line keep their old values for
 		' this tick, but both flags are still reset.
@@ -179,28 +179,28 @@ Partial Public Class formMain
             ActualizaModoAvanzado()
         Else
 
-            ' iOut starts at 0 on every tick, and the last checked button sets it. Buttons past
+            ' matrixSource starts at 0 on every tick, and the last checked button sets it. Buttons past
             ' the model's input count map from 9 upward. For example, with 2 inputs, the third
             ' button gives 3+8-2 = 9.
             For m As Integer = 0 To 3
                 If rbEntradas(m).Checked Then
-                    iOut = m + 1
+                    matrixSource = m + 1
 
-                    If iOut > modelInputsCount Then
-                        iOut = m + 1 + 8 - modelInputsCount
+                    If matrixSource > modelInputsCount Then
+                        matrixSource = m + 1 + 8 - modelInputsCount
                     End If
 
                 End If
             Next
 
             For u As Integer = 0 To modelOutputsCount - 1
-                Me.chkSalidas(u).Checked = zes.Info.Cobranet.ucCM2_Salida(u) = iOut
+                Me.chkSalidas(u).Checked = zes.Info.Cobranet.ucCM2_Salida(u) = matrixSource
             Next
 
             ' Outputs past the model's count read ucCM2_Salida from index 8. With 2 outputs, i=2
             ' reads index 8 and i=3 reads index 9.
             For i As Integer = modelOutputsCount To 3
-                Me.chkSalidas(i).Checked = zes.Info.Cobranet.ucCM2_Salida(i - modelOutputsCount + 8) = iOut
+                Me.chkSalidas(i).Checked = zes.Info.Cobranet.ucCM2_Salida(i - modelOutputsCount + 8) = matrixSource
             Next
 
             ActualizaFlechas()
